@@ -1,0 +1,51 @@
+Partial Class frmMenu
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LinkS12 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkS11 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkS10 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkS14 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkS17 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkS19 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkS18 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkS00 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP01 As System.Windows.Forms.LinkLabel
+    Friend WithEvents imgP32 As System.Windows.Forms.ImageList
+    Friend WithEvents LinkP04 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP02 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP03 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP05 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP10 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP09 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP08 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP07 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP06 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP11 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkP12 As System.Windows.Forms.LinkLabel
+    Friend WithEvents img16 As System.Windows.Forms.ImageList
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents lvRecent As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents ChkAutoUpdate As System.Windows.Forms.CheckBox
+    Friend WithEvents LinkUpdateInfo As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LinkRunRecent As System.Windows.Forms.LinkLabel
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents lvData As System.Windows.Forms.ListView
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents LinkNewFolder As System.Windows.Forms.LinkLabel
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents LinkUpperFolder As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkViewOpt As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkRun As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkMakeDir As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkDelete As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkMove As System.Windows.Forms.LinkLabel
+End Class
