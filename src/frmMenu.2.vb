@@ -5,7 +5,7 @@ Partial Public Class frmMenu
     Inherits Form
 
 
-    Private Sub frmMenu_Load(sender As Object, e As EventArgs)
+    Private Sub frmMenu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim nWidth As Integer = MINI_WIDTH
         Dim nHeight As Integer = MINI_HEIGHT
@@ -13,12 +13,12 @@ Partial Public Class frmMenu
 
         strApp = Application.ExecutablePath
         strApp = System.IO.Path.GetDirectoryName(strApp)
-        If Right(strApp, 1) <> "\" Then
+        If Strings.Right(strApp, 1) <> "\" Then
             strApp = strApp & "\"
         End If
 
         strMyDoc = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-        If Right(strMyDoc, 1) <> "\" Then
+        If Strings.Right(strMyDoc, 1) <> "\" Then
             strMyDoc = strMyDoc & "\"
         End If
 
@@ -226,7 +226,7 @@ Partial Public Class frmMenu
 
     End Sub
 
-    Private Sub frmMenu_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub frmMenu_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
 
         Dim sKey As String
         Dim val1 As Integer

@@ -7,29 +7,6 @@ Imports Microsoft.Win32
 Partial Public Class frmMenu
     Inherits System.Windows.Forms.Form
 
-    ' プロジェクト定義ファイル格納キー
-    Public Const KEY_START As String = "Software\Structure\RCS8\Startup"
-    Private Const VAL_USER_PATH As String = "UserFile"
-    Private Const VAL_DARK As String = "DarkMode"
-
-    Private Const FOLDER_INDEX As Integer = 56
-
-    Private strUserPath As String
-    Private strHelp As String
-    ''' <summary>
-    ''' Current folder; every path is built as strExDir + "\" + name.
-    ''' </summary>
-    Private strExDir As String
-    ''' <summary>
-    ''' Names of the selected items, read only after SetExSel returns True.
-    ''' </summary>
-    Private strExSel As ArrayList
-
-    ''' <summary>
-    ''' Untyped; while it is Nothing or 0 the colour radio handler does nothing.
-    ''' </summary>
-    Private done
-
     Private Sub LinkMove_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkMove.LinkClicked
         'デフォルトフォルダ選択
         If SetExSel() Then
