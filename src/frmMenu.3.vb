@@ -206,7 +206,7 @@ Partial Public Class frmMenu
         If strHelp <> "" Then
             Process.Start(strHelp)
         Else
-            MsgBox(strHelp + " が見つかりません", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), "エラー")
+            MsgBox(HELP_FILE + " が見つかりません", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), "エラー")
         End If
     End Sub
 
