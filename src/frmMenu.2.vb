@@ -107,7 +107,7 @@ Partial Public Class frmMenu
 
         If sVal <> "" And System.IO.Directory.Exists(sVal) Then
             strDefaultExDir = sVal
-            bDefaultExDir = True
+            bDefaultExDir = RegKey.GetValue(VAL_FOLDER, 1) > 0
         End If
 
         ' An "App" value overrides the executable folder. This must precede writing VAL_RC and
@@ -877,7 +877,8 @@ Partial Public Class frmMenu
             Exit Sub
         End If
 
-        ' Only the default folder is persisted. The folder currently shown is left as it is.
+        ' The default folder and whether it is shown at start are persisted. The folder currently
+        ' shown is left as it is.
         strDefaultExDir = xDlg.m_strDefaultExDir
         bDefaultExDir = xDlg.m_bDefaultExDir
         xDlg.Dispose()
@@ -885,6 +886,7 @@ Partial Public Class frmMenu
         Dim RegKey As Microsoft.Win32.RegistryKey
         RegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(KEY_START, True)
         RegKey.SetValue(VAL_DEFAULT_FOLDER, strDefaultExDir)
+        RegKey.SetValue(VAL_FOLDER, If(bDefaultExDir, 1, 0))
         RegKey.Close()
 
     End Sub

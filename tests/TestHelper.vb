@@ -75,6 +75,27 @@ Module TestHelper
         End If
     End Sub
 
+    ''' <summary>
+    ''' The answer that picks folder in the menu's FolderBrowserDialog1 and presses OK.
+    ''' </summary>
+    Public Function ChooseFolder(menu As frmMenu, folder As String) As Action(Of Form)
+        Return Sub(f)
+                   menu.FolderBrowserDialog1.SelectedPath = folder
+                   f.DialogResult = DialogResult.OK
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Each row of a list as its type and name, joined by "|".
+    ''' </summary>
+    Public Function Rows(list As ListView) As List(Of String)
+        Dim result As New List(Of String)
+        For Each item As ListViewItem In list.Items
+            result.Add(item.Text & "|" & item.SubItems(1).Text)
+        Next
+        Return result
+    End Function
+
     Public Sub DoubleClick(ctl As Control)
         Raise(ctl, "OnDoubleClick", EventArgs.Empty)
     End Sub
