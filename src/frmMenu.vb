@@ -18,10 +18,11 @@ Partial Public Class frmMenu
         ReDim RecentFiles(MAX_RECENT - 1)
         ReDim DataID(MAX_RECENT - 1, 2)
 
-        ReDim TITLE_JOB(CHART_PRN_INDEX - 1)
+        ReDim TITLE_JOB(CHART_PRN_INDEX)
         For i = 0 To CHART_PRN_INDEX - 1
             TITLE_JOB(i) = GetExt(i)
         Next
+        TITLE_JOB(CHART_PRN_INDEX) = CHART_PRN_TITLE
 
         ReDim ORDER_RC(MAX_RC - 1)
         For i = 0 To MAX_RC - 1
