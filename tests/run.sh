@@ -7,4 +7,4 @@ packages=${NUGET_PACKAGES:-$HOME/.nuget/packages}
 dotnet build tests -c Release -o tests/out -nologo -v q
 bash stubs/install.sh tests/out
 export HOME=$(mktemp -d) MONO_IOMAP=all
-xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/out/Suite2Try.Tests.dll -parallel none -noshadow
+timeout 900 xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/out/Suite2Try.Tests.dll -parallel none -noshadow
