@@ -207,7 +207,6 @@ Partial Public Class frmMenu
         Me.TabControl1.Name = "TabControl1"
         Me.TabControl1.SelectedIndex = 0
         Me.TabControl1.Size = New System.Drawing.Size(610, 568)
-        Me.TabControl1.TabIndex = 0
         '
         'TabPage1
         '
@@ -730,7 +729,6 @@ Partial Public Class frmMenu
         Me.lvRecent.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3})
         Me.lvRecent.FullRowSelect = True
         Me.lvRecent.Location = New System.Drawing.Point(16, 40)
-        Me.lvRecent.MultiSelect = False
         Me.lvRecent.Name = "lvRecent"
         Me.lvRecent.Size = New System.Drawing.Size(570, 220)
         Me.lvRecent.View = System.Windows.Forms.View.Details
