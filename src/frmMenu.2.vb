@@ -283,7 +283,7 @@ Partial Public Class frmMenu
     Private Sub GetVersion(ByRef nVer1 As Integer, ByRef nVer2 As Integer, ByRef nVer3 As Integer)
 
         Dim strPath As String
-        Dim sr As System.IO.StreamReader
+        Dim sr As System.IO.StreamReader = Nothing
         Dim sLine, sVal As String
         Dim idx1, idx2 As Integer
 
@@ -324,6 +324,7 @@ Partial Public Class frmMenu
         Catch ex As Exception
             ' Any read or CInt failure resets all three versions to 0, so no version labels are
             ' set.
+            If Not sr Is Nothing Then sr.Close()
             nVer1 = 0
             nVer2 = 0
             nVer3 = 0
@@ -388,8 +389,8 @@ Partial Public Class frmMenu
         Dim i As Integer
         Dim File As String
 
+        Dim RegKey As Microsoft.Win32.RegistryKey = Nothing
         Try
-            Dim RegKey As Microsoft.Win32.RegistryKey
             ' OpenSubKey returns Nothing when the key is absent. The GetValue call then throws,
             ' and the Catch leaves the recent list empty.
             RegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(KEY_FILES, True)
@@ -434,7 +435,7 @@ Partial Public Class frmMenu
 
 
         Catch ex As Exception
-
+            If Not RegKey Is Nothing Then RegKey.Close()
         End Try
 
     End Sub
@@ -450,7 +451,8 @@ Partial Public Class frmMenu
         Dim strExt As String
         strExt = System.IO.Path.GetExtension(strPath)
         ' Takes the three characters after the dot, so ".R05" gives "R05". An extension shorter
-        ' than three characters makes Substring throw.
+        ' than three characters is not one of this edition's files.
+        If strExt.Length < 4 Then Exit Sub
         strExt = strExt.Substring(1, 3)
         strExt = strExt.ToUpper()
 
@@ -477,9 +479,8 @@ Partial Public Class frmMenu
             strExt = strExt.Substring(1, 1)
         End If
 
-        ' A non-numeric suffix such as "RXY" makes CInt throw. Inside SetRecentFiles the Try then
-        ' stops loading the remaining recent entries.
-        nIndex = CInt(strExt)
+        ' A non-numeric suffix such as "RXY" is not one of this edition's files either.
+        If Not Integer.TryParse(strExt, nIndex) Then Exit Sub
 
         If nIndex <= 0 Then Exit Sub
 

@@ -125,7 +125,6 @@ Partial Public Class frmMenu
                     lvData.Items(sel_index).SubItems(1).Text = str
                 Catch ex As Exception
                     ShowWarning("ファイル名の変更に失敗しました")
-                    Return
                 End Try
             End If
         End If
