@@ -10,8 +10,7 @@ Partial Public Class frmMenu
     Private Sub LinkMove_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkMove.LinkClicked
         'デフォルトフォルダ選択
         If SetExSel() Then
-            ' 1 is FO_MOVE for SHFileOperation.
-            Const EXE_T = 1
+            Const FO_MOVE = 1
             Dim DestDir As String
             Dim strFrom As String = ""
             Dim strTo As String = ""
@@ -36,7 +35,7 @@ Partial Public Class frmMenu
                 Next
                 Try
                     shStruct.hwnd = IntPtr.Zero
-                    shStruct.wFunc = EXE_T
+                    shStruct.wFunc = FO_MOVE
                     shStruct.pFrom = strFrom
                     shStruct.pTo = strTo
                     ' &H40 is FOF_ALLOWUNDO, so the shell can undo the move.
@@ -60,7 +59,7 @@ Partial Public Class frmMenu
 
     Private Sub LinkDelete_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkDelete.LinkClicked
         'デフォルトフォルダ削除
-        Const EXE_D = 3
+        Const FO_DELETE = 3
         If SetExSel() Then
             Dim strFrom As String = ""
             Dim shStruct As NativeMethods.SHFILEOPSTRUCT
@@ -70,7 +69,7 @@ Partial Public Class frmMenu
             Next
             Try
                 shStruct.hwnd = IntPtr.Zero
-                shStruct.wFunc = EXE_D
+                shStruct.wFunc = FO_DELETE
                 shStruct.pFrom = strFrom
                 shStruct.pTo = Nothing
                 ' With FOF_ALLOWUNDO the items go to the Recycle Bin rather than being removed
@@ -274,14 +273,14 @@ Partial Public Class frmMenu
         RunExe(4, step_no, "")
     End Sub
 
-    Private Function GetVweTimber() As String
+    Private Function GetVerTimber() As String
         ' Returns - when Timber1.exe is absent, otherwise major.minor.build, e.g. 3.2.14.
         Dim strVersion As String = "-"
-        Dim strFrom As String = strApp + "Timber1.exe"
+        Dim strPath As String = strApp + "Timber1.exe"
 
-        If File.Exists(strFrom) Then
+        If File.Exists(strPath) Then
             Dim VInfo As FileVersionInfo
-            VInfo = FileVersionInfo.GetVersionInfo(strFrom)
+            VInfo = FileVersionInfo.GetVersionInfo(strPath)
             strVersion = VInfo.FileMajorPart & "." & VInfo.FileMinorPart
             strVersion = strVersion & "." & VInfo.FileBuildPart
         End If
@@ -293,8 +292,8 @@ Partial Public Class frmMenu
         Process.Start(strHtml)
     End Sub
 
-    Private Function getControls(ByVal target As Control) As ArrayList
-        '全てのコントロールを取得
+    Private Function getLinkLabels(ByVal target As Control) As ArrayList
+        '全てのリンクラベルを取得
         Dim list As New ArrayList
         ' Walks every level, so LinkLabels inside panels and group boxes are found; containers
         ' themselves are not added.
@@ -303,7 +302,7 @@ Partial Public Class frmMenu
                 list.Add(ctrl)
             End If
             If ctrl.HasChildren Then
-                list.AddRange(getControls(ctrl))
+                list.AddRange(getLinkLabels(ctrl))
             End If
         Next
         Return list

@@ -148,7 +148,7 @@ Partial Public Class frmMenu
         If ProgramID(2) > 0 And nSCVer > 0 Then LabelVer2.Text = "8." & CStr(nSCVer \ 100) & "." & CStr(nSCVer Mod 100)
         If ProgramID(3) > 0 And nRPVer > 0 Then LabelVer3.Text = "8." & CStr(nRPVer \ 100) & "." & CStr(nRPVer Mod 100)
 
-        If nProduct = 0 Then LabelVer4.Text = GetVweTimber()
+        If nProduct = 0 Then LabelVer4.Text = GetVerTimber()
 
         strHelp = strApp & HELP_FILE
 
@@ -205,8 +205,8 @@ Partial Public Class frmMenu
         TabPage6.BackColor = color1
         TabPage7.BackColor = color1
 
-        For Each ctl As Control In getControls(Me)
-            ' DirectCast requires every control that getControls yields to be a LinkLabel, or an
+        For Each ctl As Control In getLinkLabels(Me)
+            ' DirectCast requires every control that getLinkLabels yields to be a LinkLabel, or an
             ' InvalidCastException is thrown.
             DirectCast(ctl, LinkLabel).LinkColor = color2
         Next
@@ -387,7 +387,7 @@ Partial Public Class frmMenu
 
         Dim id1, id2, id3 As Integer
         Dim i As Integer
-        Dim File As String
+        Dim strFile As String
 
         Dim RegKey As Microsoft.Win32.RegistryKey = Nothing
         Try
@@ -399,14 +399,14 @@ Partial Public Class frmMenu
             ' Reads File1, File2, ... up to MAX_RECENT and stops at the first empty value. Missing
             ' or unrecognised files are skipped without ending the loop.
             Do
-                File = CStr(RegKey.GetValue("File" & CStr(i), ""))
-                If File = "" Then Exit Do
-                If System.IO.File.Exists(File) Then
-                    SetDataID(File, id1, id2, id3)
+                strFile = CStr(RegKey.GetValue("File" & CStr(i), ""))
+                If strFile = "" Then Exit Do
+                If System.IO.File.Exists(strFile) Then
+                    SetDataID(strFile, id1, id2, id3)
                     If id3 <> -1 Then
                         ' nRecent is not reset here, so this must run only once per form.
                         nRecent += 1
-                        RecentFiles(nRecent - 1) = File
+                        RecentFiles(nRecent - 1) = strFile
                         DataID(nRecent - 1, 0) = id1
                         DataID(nRecent - 1, 1) = id2
                         DataID(nRecent - 1, 2) = id3
