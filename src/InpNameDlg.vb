@@ -21,7 +21,7 @@ Public Class InpNameDlg
 
     Private Sub BtnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOk.Click
         If TextName.Text = "" Then
-            MsgBox("名前を入力してください", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "警告")
+            MsgBox("名前を入力してください", MsgBoxStyle.Exclamation, "警告")
             Return
         End If
         m_Name = TextName.Text

@@ -50,7 +50,7 @@ Public Class ViewOptDlg
 
         ' A checked box with no folder is refused; unchecked, an empty folder is accepted.
         If ChkDefaultExDir.Checked And TextDefaultExDir.Text = "" Then
-            MsgBox("既定のフォルダを選択してください", CType(MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle), "警告")
+            MsgBox("既定のフォルダを選択してください", MsgBoxStyle.Exclamation, "警告")
             Return
         End If
         ' The fields change only here, so Cancel leaves the caller's values as they were.

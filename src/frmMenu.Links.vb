@@ -89,7 +89,6 @@ Partial Public Class frmMenu
 
     Private Sub LinkRename_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkRename.LinkClicked
         'デフォルトフォルダのファイル名変更
-        Dim SelCount As Integer = lvData.SelectedItems.Count
         Dim sel_index As Integer = GetSelIndex()
         If sel_index = -1 Then Return
         ' Folders are told apart only by their icon index; only files can be renamed.
@@ -193,7 +192,7 @@ Partial Public Class frmMenu
         ' strApp is joined with no separator added, so it must end with a backslash.
         strExeName = strApp + "wiseupdt.exe"
         If Not File.Exists(strExeName) Then
-            MsgBox("wiseupdt.exe が見つかりません", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), "エラー")
+            MsgBox("wiseupdt.exe が見つかりません", MsgBoxStyle.Critical, "エラー")
             Return
         End If
         Process.Start(strExeName)
@@ -204,7 +203,7 @@ Partial Public Class frmMenu
         If strHelp <> "" Then
             Process.Start(strHelp)
         Else
-            MsgBox(HELP_FILE + " が見つかりません", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), "エラー")
+            MsgBox(HELP_FILE + " が見つかりません", MsgBoxStyle.Critical, "エラー")
         End If
     End Sub
 
@@ -213,7 +212,7 @@ Partial Public Class frmMenu
         Dim strHtml As String
         strHtml = strApp + "Info\history.htm"
         If Not File.Exists(strHtml) Then
-            MsgBox("history.htm が見つかりません", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), "エラー")
+            MsgBox("history.htm が見つかりません", MsgBoxStyle.Critical, "エラー")
             Return
         End If
         Process.Start(strHtml)
@@ -224,7 +223,7 @@ Partial Public Class frmMenu
         Dim strHtml As String
         strHtml = strApp + "Info\about.htm"
         If Not File.Exists(strHtml) Then
-            MsgBox("about.htm が見つかりません", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), "エラー")
+            MsgBox("about.htm が見つかりません", MsgBoxStyle.Critical, "エラー")
             Return
         End If
         Process.Start(strHtml)
@@ -235,7 +234,7 @@ Partial Public Class frmMenu
         Dim strHtml As String
         strHtml = strApp + "Info\InfoXml.htm"
         If Not File.Exists(strHtml) Then
-            MsgBox("InfoXml.htm が見つかりません", CType(MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, MsgBoxStyle), "エラー")
+            MsgBox("InfoXml.htm が見つかりません", MsgBoxStyle.Critical, "エラー")
             Return
         End If
         Process.Start(strHtml)

@@ -9,7 +9,6 @@ Partial Public Class frmMenu
 
         Dim nWidth As Integer = MINI_WIDTH
         Dim nHeight As Integer = MINI_HEIGHT
-        Dim nAutoUpdate As Integer
 
         strApp = Application.ExecutablePath
         strApp = System.IO.Path.GetDirectoryName(strApp)
@@ -90,7 +89,6 @@ Partial Public Class frmMenu
 
         nWidth = RegKey.GetValue(VAL_WIDTH, nWidth)
         nHeight = RegKey.GetValue(VAL_HEIGHT, nHeight)
-        nAutoUpdate = RegKey.GetValue(VAL_AUTO_UPDATE, 1)
 
         ' Stored sizes below the minimum are raised to it.
         If nWidth < MINI_WIDTH Then nWidth = MINI_WIDTH
@@ -144,7 +142,7 @@ Partial Public Class frmMenu
 
         ' A version of 812 is shown as "8.8.12". The remainder is not padded, so 105 shows
         ' "8.1.5".
-        If ProgramID(1) > 0 And nRCVer > 0 Then LabelVer1.Text = "8." & CStr(CInt(nRCVer \ 100)) & "." & CStr(nRCVer Mod 100)
+        If ProgramID(1) > 0 And nRCVer > 0 Then LabelVer1.Text = "8." & CStr(nRCVer \ 100) & "." & CStr(nRCVer Mod 100)
         If ProgramID(2) > 0 And nSCVer > 0 Then LabelVer2.Text = "8." & CStr(nSCVer \ 100) & "." & CStr(nSCVer Mod 100)
         If ProgramID(3) > 0 And nRPVer > 0 Then LabelVer3.Text = "8." & CStr(nRPVer \ 100) & "." & CStr(nRPVer Mod 100)
 
@@ -841,7 +839,7 @@ Partial Public Class frmMenu
 
     Private Sub lvData_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lvData.ColumnClick
 
-        Dim nCol As Integer = e.Column()
+        Dim nCol As Integer = e.Column
 
         If nCol = 0 Then
             lvData.ListViewItemSorter = Nothing 'avoid exception
