@@ -495,10 +495,8 @@ Partial Public Class frmMenu
         Else
             If nIndex > MAX_RP Then Exit Sub
             id2 = nIndex
-            ' The P range starts at fixed offset 43, while GetExt subtracts MAX_RC + MAX_SC for P
-            ' and treats indices below 43 as S. Both must stay equal or extensions and image
-            ' indices stop round-tripping.
-            id3 = 43 + nIndex - 1
+            ' The P range starts after the R and S ranges, at MAX_RC + MAX_SC, as in GetExt.
+            id3 = MAX_RC + MAX_SC + nIndex - 1
         End If
 
     End Sub
@@ -526,20 +524,20 @@ Partial Public Class frmMenu
         Dim i, index As Integer
 
         If ProgramID(1) > 0 Then
-            For i = 0 To 23
+            For i = 0 To MAX_RC - 1
                 index = ORDER_RC(i) - 1
                 SearchFile(GetExt(index), index)
             Next
         End If
         If ProgramID(2) > 0 Then
-            For i = 0 To 18
+            For i = 0 To MAX_SC - 1
                 index = MAX_RC + ORDER_SC(i) - 1
                 SearchFile(GetExt(index), index)
             Next
         End If
         If ProgramID(3) > 0 Then
-            For i = 0 To 11
-                index = 43 + ORDER_RP(i) - 1
+            For i = 0 To MAX_RP - 1
+                index = MAX_RC + MAX_SC + ORDER_RP(i) - 1
                 SearchFile(GetExt(index), index)
             Next
         End If
@@ -565,7 +563,7 @@ Partial Public Class frmMenu
             strExt = CStr(nIndex + 1)
             If strExt.Length = 1 Then strExt = "0" & strExt
             strExt = "R" & strExt
-        ElseIf nIndex < 43 Then
+        ElseIf nIndex < MAX_RC + MAX_SC Then
             strExt = CStr(nIndex - MAX_RC + 1)
             If strExt.Length = 1 Then strExt = "0" & strExt
             strExt = "S" & strExt
