@@ -1,5 +1,5 @@
 ''' <summary>
-''' The data folder tab: the list (J7), the file operations (J8) and the default folder (J9).
+''' The data folder tab: the list, the file operations and the default folder.
 ''' </summary>
 Public Class DataFolderTests
 

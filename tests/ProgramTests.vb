@@ -1,8 +1,8 @@
 Imports System.Text.RegularExpressions
 
 ''' <summary>
-''' The suite's programs (J2-J5), the updater (J12), the version labels (J1) and the documents
-''' (J13), each started from the menu.
+''' The suite's programs, the updater, the version labels and the documents,
+''' each started from the menu.
 ''' </summary>
 Public Class ProgramTests
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Recent files (J6), chart print (J10), and the settings that hold from one start to the next:
-''' news page (J11), user folder (J14), colour mode (J15) and size (J16).
+''' Recent files, chart print, and the settings that hold from one start to the next:
+''' news page, user folder, colour mode and size.
 ''' </summary>
 Public Class SettingsTests
 
