@@ -1,7 +1,4 @@
 Imports System.IO
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Environment
 Imports Microsoft.Win32
 
 Partial Public Class frmMenu

@@ -1,7 +1,3 @@
-Imports System.Runtime.InteropServices
-Imports System.ComponentModel
-Imports Microsoft.Win32
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmMenu
     Inherits System.Windows.Forms.Form
