@@ -70,22 +70,20 @@ Partial Public Class frmMenu
 
         End Select
 
-        Dim sKey As String
         Dim sVal As String
         Dim nOpt As Integer
         Dim RegKey As Microsoft.Win32.RegistryKey
 
         ' get registry
-        sKey = KEY_START
         ' Opens, creates if missing, closes, then reopens writable, so the later reads and
         ' SetValue calls always get a non-Nothing writable key.
-        RegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sKey, True)
+        RegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(KEY_START, True)
         If RegKey Is Nothing Then
-            RegKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(sKey)
+            RegKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey(KEY_START)
         End If
         RegKey.Close()
 
-        RegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sKey, True)
+        RegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(KEY_START, True)
 
         nWidth = RegKey.GetValue(VAL_WIDTH, nWidth)
         nHeight = RegKey.GetValue(VAL_HEIGHT, nHeight)
@@ -226,12 +224,10 @@ Partial Public Class frmMenu
 
     Private Sub frmMenu_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
 
-        Dim sKey As String
         Dim val1 As Integer
         Dim RegKey As Microsoft.Win32.RegistryKey
 
-        sKey = KEY_START
-        RegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sKey, True)
+        RegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(KEY_START, True)
 
         ' Size is saved only in the normal state, so maximised or minimised bounds are never
         ' stored. A size equal to the minimum is not written.
